@@ -1,0 +1,140 @@
+' Stand-in for the business-object framework that CustomersBO imports, which can't be had here:
+' the base of a business object, holding its table, its current row and its event handlers. It
+' has no database access.
+Namespace MicroFour.StrataFrame.Business
+
+    <System.Serializable()> _
+    Public MustInherit Class BusinessLayer
+        Inherits System.ComponentModel.Component
+
+        Private _CurrentDataTable As System.Data.DataTable
+        Private _CurrentRow As System.Data.DataRow
+        Private _EventHandlers As New Dictionary(Of String, [Delegate])
+        Private _RequiredFields As New RequiredFieldsCollection()
+        Private _ParentRelationship As IBusinessParentRelationship
+
+        ''' <summary>
+        ''' Raised for a new row once it is current, before it is added to the table.
+        ''' </summary>
+        Public Event SetDefaultValues()
+        Public Event CheckRulesOnCurrentRow(ByVal e As CheckRulesEventArgs)
+
+        Public Sub New()
+            _CurrentDataTable = New System.Data.DataTable(TableName)
+            _CurrentDataTable.Columns.AddRange(CreateTableSchema())
+        End Sub
+
+        Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            Me.New()
+        End Sub
+
+#Region " Table "
+        Public MustOverride ReadOnly Property Database() As String
+        Public MustOverride ReadOnly Property TableSchema() As String
+        Public MustOverride ReadOnly Property TableName() As String
+        Public MustOverride ReadOnly Property PrimaryKeyFields() As String()
+        Protected MustOverride ReadOnly Property AllFieldNames() As String
+        Public MustOverride ReadOnly Property AllFieldsList() As List(Of String)
+        Public MustOverride ReadOnly Property FieldDbTypes() As Dictionary(Of String, System.Data.DbType)
+        Public MustOverride ReadOnly Property FieldEnums() As BusinessLayerFieldEnumDictionary
+        Public MustOverride ReadOnly Property FieldLengths() As Dictionary(Of String, Integer)
+        Public MustOverride ReadOnly Property FieldNativeDbTypes() As Dictionary(Of String, Integer)
+        Public MustOverride ReadOnly Property FieldPermissionKeys() As Dictionary(Of String, String)
+        Public MustOverride Function GetFieldEnumType() As System.Type
+        Protected MustOverride Function CreateTableSchema() As System.Data.DataColumn()
+
+        Public ReadOnly Property CurrentDataTable() As System.Data.DataTable
+            Get
+                Return _CurrentDataTable
+            End Get
+        End Property
+
+        Public ReadOnly Property CurrentRow() As System.Data.DataRow
+            Get
+                Return _CurrentRow
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Makes a row whose columns hold their type's empty value the current row, raises
+        ''' SetDefaultValues, then adds the row to the table.
+        ''' </summary>
+        Public Sub NewRow()
+            Dim row As System.Data.DataRow = _CurrentDataTable.NewRow()
+            For Each column As System.Data.DataColumn In _CurrentDataTable.Columns
+                If column.DataType Is GetType(String) Then
+                    row(column) = String.Empty
+                Else
+                    row(column) = Activator.CreateInstance(column.DataType)
+                End If
+            Next
+            _CurrentRow = row
+            RaiseEvent SetDefaultValues()
+            _CurrentDataTable.Rows.Add(row)
+        End Sub
+#End Region
+
+#Region " Field events "
+        ''' <summary>
+        ''' Handlers are kept per key and combined; a key with no handler gives Nothing.
+        ''' </summary>
+        Protected Sub AddEventHandler(ByVal key As String, ByVal handler As [Delegate])
+            _EventHandlers(key) = [Delegate].Combine(GetEventHandler(key), handler)
+        End Sub
+
+        Protected Sub RemoveEventHandler(ByVal key As String, ByVal handler As [Delegate])
+            _EventHandlers(key) = [Delegate].Remove(GetEventHandler(key), handler)
+        End Sub
+
+        Protected Function GetEventHandler(ByVal key As String) As [Delegate]
+            Dim handler As [Delegate] = Nothing
+            _EventHandlers.TryGetValue(key, handler)
+            Return handler
+        End Function
+#End Region
+
+#Region " Binding "
+        Protected MustOverride ReadOnly Property AreCustomDescriptorsEvaluated() As Boolean
+        Protected MustOverride ReadOnly Property PropertyDescriptors() As PropertyDescriptorDictionary
+#End Region
+
+#Region " Field security "
+        Protected MustOverride Function CreateNewFieldSecurityEventArgs(ByVal Field As System.Enum, ByVal CustomField As String, ByVal PermissionKey As String, ByVal Perm As MicroFour.StrataFrame.Security.PermissionInfo) As CheckFieldSecurityEventArgsBase
+        Protected MustOverride Sub OnCheckFieldSecurity(ByVal e As CheckFieldSecurityEventArgsBase)
+#End Region
+
+#Region " Rules "
+        Public Overridable Property RequiredFields() As RequiredFieldsCollection
+            Get
+                Return _RequiredFields
+            End Get
+            Set(ByVal Value As RequiredFieldsCollection)
+                _RequiredFields = Value
+            End Set
+        End Property
+
+        Public Overridable Property ParentRelationship() As IBusinessParentRelationship
+            Get
+                Return _ParentRelationship
+            End Get
+            Set(ByVal Value As IBusinessParentRelationship)
+                _ParentRelationship = Value
+            End Set
+        End Property
+
+        Protected Sub AddBrokenRule(ByVal Field As System.Enum, ByVal ErrorMessage As String)
+        End Sub
+
+        Protected Sub AddBrokenRule(ByVal FieldName As String, ByVal ErrorMessage As String)
+        End Sub
+
+        Protected Sub AddBrokenRuleByKey(ByVal Field As System.Enum, ByVal ErrorMessageKey As String)
+        End Sub
+
+        Protected Sub AddBrokenRuleByKey(ByVal FieldName As String, ByVal ErrorMessageKey As String)
+        End Sub
+#End Region
+
+    End Class
+
+End Namespace
