@@ -6,6 +6,7 @@ Namespace MicroFour.StrataFrame.Business
     <System.Serializable()> _
     Public MustInherit Class BusinessLayer
         Inherits System.ComponentModel.Component
+        Implements System.ComponentModel.ITypedList
 
         Private _CurrentDataTable As System.Data.DataTable
         Private _CurrentRow As System.Data.DataRow
@@ -96,6 +97,17 @@ Namespace MicroFour.StrataFrame.Business
 #Region " Binding "
         Protected MustOverride ReadOnly Property AreCustomDescriptorsEvaluated() As Boolean
         Protected MustOverride ReadOnly Property PropertyDescriptors() As PropertyDescriptorDictionary
+
+        ''' <summary>
+        ''' List binding asks here for the fields it reads and writes through the descriptors.
+        ''' </summary>
+        Public Function GetItemProperties(ByVal listAccessors() As System.ComponentModel.PropertyDescriptor) As System.ComponentModel.PropertyDescriptorCollection Implements System.ComponentModel.ITypedList.GetItemProperties
+            Return New System.ComponentModel.PropertyDescriptorCollection(PropertyDescriptors.Values.ToArray())
+        End Function
+
+        Public Function GetListName(ByVal listAccessors() As System.ComponentModel.PropertyDescriptor) As String Implements System.ComponentModel.ITypedList.GetListName
+            Return TableName
+        End Function
 #End Region
 
 #Region " Field security "
