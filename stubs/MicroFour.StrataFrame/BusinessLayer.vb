@@ -113,6 +113,25 @@ Namespace MicroFour.StrataFrame.Business
 #Region " Field security "
         Protected MustOverride Function CreateNewFieldSecurityEventArgs(ByVal Field As System.Enum, ByVal CustomField As String, ByVal PermissionKey As String, ByVal Perm As MicroFour.StrataFrame.Security.PermissionInfo) As CheckFieldSecurityEventArgsBase
         Protected MustOverride Sub OnCheckFieldSecurity(ByVal e As CheckFieldSecurityEventArgsBase)
+
+        ''' <summary>
+        ''' Returns the permission on a field that the CheckFieldSecurity handlers leave, starting
+        ''' from one that grants. A name that is not a table column goes as CUSTOM_FIELD.
+        ''' </summary>
+        Public Function GetFieldPermission(ByVal FieldName As String) As MicroFour.StrataFrame.Security.PermissionInfo
+            Dim FieldKey As String = FieldName
+            Dim CustomField As String = Nothing
+            If Not AllFieldsList.Contains(FieldName) Then
+                FieldKey = "CUSTOM_FIELD"
+                CustomField = FieldName
+            End If
+            Dim PermissionKey As String = Nothing
+            FieldPermissionKeys.TryGetValue(FieldName, PermissionKey)
+            Dim Perm As New MicroFour.StrataFrame.Security.PermissionInfo(MicroFour.StrataFrame.Security.PermissionAction.Grant)
+            Dim e As CheckFieldSecurityEventArgsBase = CreateNewFieldSecurityEventArgs(FieldEnums(FieldKey), CustomField, PermissionKey, Perm)
+            OnCheckFieldSecurity(e)
+            Return e.Permission
+        End Function
 #End Region
 
 #Region " Rules "
