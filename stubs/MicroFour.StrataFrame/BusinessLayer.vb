@@ -13,6 +13,7 @@ Namespace MicroFour.StrataFrame.Business
         Private _EventHandlers As New Dictionary(Of String, [Delegate])
         Private _RequiredFields As New RequiredFieldsCollection()
         Private _ParentRelationship As IBusinessParentRelationship
+        Private _BrokenRules As New List(Of BrokenRule)
 
         ''' <summary>
         ''' Raised for a new row once it is current, before it is added to the table.
@@ -153,16 +154,46 @@ Namespace MicroFour.StrataFrame.Business
             End Set
         End Property
 
+        Public ReadOnly Property BrokenRules() As System.Collections.ObjectModel.ReadOnlyCollection(Of BrokenRule)
+            Get
+                Return _BrokenRules.AsReadOnly()
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Checks the current row: each required field must hold a value other than DBNull or an
+        ''' empty string, then the CheckRulesOnCurrentRow handlers add their own broken rules.
+        ''' Returns True when no rule is broken.
+        ''' </summary>
+        Public Function CheckRules() As Boolean
+            _BrokenRules.Clear()
+            For Each FieldName As String In RequiredFields
+                Dim Value As Object = CurrentRow(FieldName)
+                If Value Is DBNull.Value OrElse String.Empty.Equals(Value) Then
+                    AddBrokenRule(FieldName, FieldName & " is required.")
+                End If
+            Next
+            RaiseEvent CheckRulesOnCurrentRow(New CheckRulesEventArgs())
+            Return _BrokenRules.Count = 0
+        End Function
+
         Protected Sub AddBrokenRule(ByVal Field As System.Enum, ByVal ErrorMessage As String)
+            AddBrokenRule(Field.ToString(), ErrorMessage)
         End Sub
 
         Protected Sub AddBrokenRule(ByVal FieldName As String, ByVal ErrorMessage As String)
+            _BrokenRules.Add(New BrokenRule(FieldName, ErrorMessage))
         End Sub
 
+        ''' <summary>
+        ''' The stand-in has no localized messages, so the key is the message.
+        ''' </summary>
         Protected Sub AddBrokenRuleByKey(ByVal Field As System.Enum, ByVal ErrorMessageKey As String)
+            AddBrokenRule(Field.ToString(), ErrorMessageKey)
         End Sub
 
         Protected Sub AddBrokenRuleByKey(ByVal FieldName As String, ByVal ErrorMessageKey As String)
+            AddBrokenRule(FieldName, ErrorMessageKey)
         End Sub
 #End Region
 
