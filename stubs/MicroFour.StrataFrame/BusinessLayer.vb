@@ -6,7 +6,7 @@ Namespace MicroFour.StrataFrame.Business
     <System.Serializable()> _
     Public MustInherit Class BusinessLayer
         Inherits System.ComponentModel.Component
-        Implements System.ComponentModel.ITypedList
+        Implements System.ComponentModel.ITypedList, System.Runtime.Serialization.ISerializable
 
         Private _CurrentDataTable As System.Data.DataTable
         Private _CurrentRow As System.Data.DataRow
@@ -26,8 +26,26 @@ Namespace MicroFour.StrataFrame.Business
             _CurrentDataTable.Columns.AddRange(CreateTableSchema())
         End Sub
 
+        ''' <summary>
+        ''' Restores the rows that GetObjectData wrote, and which of them was current.
+        ''' </summary>
         Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             Me.New()
+            For Each Values As Object() In CType(info.GetValue("Rows", GetType(Object())), Object())
+                _CurrentDataTable.Rows.Add(Values)
+            Next
+            Dim CurrentRowIndex As Integer = info.GetInt32("CurrentRowIndex")
+            If CurrentRowIndex >= 0 Then
+                _CurrentRow = _CurrentDataTable.Rows(CurrentRowIndex)
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Writes the values of each row and the current row's index; event handlers are not kept.
+        ''' </summary>
+        Public Overridable Sub GetObjectData(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext) Implements System.Runtime.Serialization.ISerializable.GetObjectData
+            info.AddValue("Rows", _CurrentDataTable.Rows.Cast(Of System.Data.DataRow)().Select(Function(row) CObj(row.ItemArray)).ToArray())
+            info.AddValue("CurrentRowIndex", _CurrentDataTable.Rows.IndexOf(_CurrentRow))
         End Sub
 
 #Region " Table "
