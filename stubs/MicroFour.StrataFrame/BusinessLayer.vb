@@ -1,6 +1,6 @@
 ' Stand-in for the business-object framework that CustomersBO imports, which can't be had here:
-' the base of a business object, holding its table, its current row and its event handlers. It
-' has no database access.
+' the base of a business object: its table and current row, its event handlers, its rules, field
+' security, list binding and serialization. It has no database access.
 Namespace MicroFour.StrataFrame.Business
 
     <System.Serializable()> _
