@@ -207,7 +207,7 @@ Namespace MicroFour.StrataFrame.Business
         ''' The stand-in has no localized messages, so the key is the message.
         ''' </summary>
         Protected Sub AddBrokenRuleByKey(ByVal Field As System.Enum, ByVal ErrorMessageKey As String)
-            AddBrokenRule(Field.ToString(), ErrorMessageKey)
+            AddBrokenRule(Field, ErrorMessageKey)
         End Sub
 
         Protected Sub AddBrokenRuleByKey(ByVal FieldName As String, ByVal ErrorMessageKey As String)
