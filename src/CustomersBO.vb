@@ -896,8 +896,8 @@ Public Class CustomersBO
             Dim FieldValueChanged As Boolean = False
             Dim theRow As System.Data.DataRow = CurrentRow
             OnFieldPropertyChanging(Me, e)
-            ' If a handler sets e.FieldValue to Nothing, CType keeps Nothing, and Nothing is what
-            ' gets compared and stored.
+            ' If a handler sets e.FieldValue to Nothing, CType keeps Nothing and Nothing is compared,
+            ' but the row stores it as DBNull, which the getter then cannot read.
             Value = CType(e.FieldValue, String)
 
             If Not theRow("cust_FirstName").Equals(Value) Then
