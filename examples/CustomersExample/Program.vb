@@ -9,7 +9,7 @@ Module Program
         AddHandler bo.FieldPropertyChanged, Sub(s, e) Console.WriteLine("changed: " & e.FieldChanged.ToString())
         bo.NewRow()
 
-        Dim properties = CType(bo, System.ComponentModel.ITypedList).GetItemProperties(Nothing)
+        Dim properties = bo.GetItemProperties(Nothing)
         For Each arg As String In args
             Dim parts() As String = arg.Split(New Char() {"="c}, 2)
             Dim descriptor = properties(parts(0))
